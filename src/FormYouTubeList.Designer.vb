@@ -228,6 +228,7 @@ Partial Class FormYouTubeList
         '
         Me.ButtonSave.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ButtonSave.Enabled = False
         Me.ButtonSave.Location = New System.Drawing.Point(14, 551)
         Me.ButtonSave.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.ButtonSave.Name = "ButtonSave"

@@ -8,8 +8,9 @@ Imports System.Text
 Imports Newtonsoft.Json
 
 Public Class FormYouTubeList
-    Const GET_LIST_URL As String = "https://www.googleapis.com/youtube/v3/channels?part=contentDetails&id=${ID}&key=${API_KEY}"
-    Const GET_VIDEO_URL As String = "https://www.googleapis.com/youtube/v3/playlistItems?part=snippet&playlistId=${PLAY_LIST_ID}&maxResults=50&key=${API_KEY}&pageToken=${PAGE_TOKEN}"
+    Const GET_LIST_URL As String = "${API_ROOT}/youtube/v3/channels?part=contentDetails&id=${ID}&key=${API_KEY}"
+    Const GET_VIDEO_URL As String = "${API_ROOT}/youtube/v3/playlistItems?part=snippet&playlistId=${PLAY_LIST_ID}&maxResults=50&key=${API_KEY}&pageToken=${PAGE_TOKEN}"
+    Dim API_ROOT As String = If(Environment.GetEnvironmentVariable("YOUTUBE_API_ROOT"), "https://www.googleapis.com")
     Dim API_KEY As String
     Dim ID As String
     Dim URL As String
@@ -22,7 +23,7 @@ Public Class FormYouTubeList
     Private Sub ButtonGetChannels_Click(sender As Object, e As EventArgs) Handles ButtonGetChannels.Click
         API_KEY = TextBoxAPIKey.Text
         ID = TextBoxID.Text
-        URL = GET_LIST_URL.Replace("${ID}", ID).Replace("${API_KEY}", API_KEY)
+        URL = GET_LIST_URL.Replace("${API_ROOT}", API_ROOT).Replace("${ID}", ID).Replace("${API_KEY}", API_KEY)
         Using wc As New WebClient
             Dim settings = New JsonSerializerSettings()
             settings.ContractResolver = New Serialization.CamelCasePropertyNamesContractResolver
@@ -52,7 +53,7 @@ Public Class FormYouTubeList
     End Sub
 
     Private Sub TimerTake_Tick(sender As Object, e As EventArgs) Handles TimerTake.Tick
-        URL = GET_VIDEO_URL.Replace("${ID}", ID).Replace("${API_KEY}", API_KEY).Replace("${PLAY_LIST_ID}", PLAY_LIST_ID).Replace("${PAGE_TOKEN}", PAGE_TOKEN)
+        URL = GET_VIDEO_URL.Replace("${API_ROOT}", API_ROOT).Replace("${ID}", ID).Replace("${API_KEY}", API_KEY).Replace("${PLAY_LIST_ID}", PLAY_LIST_ID).Replace("${PAGE_TOKEN}", PAGE_TOKEN)
         Using wc As New WebClient
             Dim settings = New JsonSerializerSettings()
             settings.ContractResolver = New Serialization.CamelCasePropertyNamesContractResolver

@@ -32,7 +32,7 @@ Public Class FormYouTubeList
             Dim channelList As ChannelList = JsonConvert.DeserializeObject(Of ChannelList)(resJson)
             ' Each returned channel adds its uploads playlist ID, and an empty result leaves the
             ' combo box disabled.
-            Dim lists() As String = channelList.items.Select(Function(x) x.contentDetails.relatedPlaylists.uploads).ToArray
+            Dim lists() As String = If(channelList.items, New List(Of ChannelListItem)).Select(Function(x) x.contentDetails.relatedPlaylists.uploads).ToArray
             ComboBoxChannel.Items.Clear()
             ComboBoxChannel.Items.AddRange(lists)
             ComboBoxChannel.Enabled = ComboBoxChannel.Items.Count <> 0

@@ -68,8 +68,9 @@ Public Module YouTubeApiStub
                     From channel In channels Where channel.Value(Of String)("id") = id
                     Select Tagged(New With {.kind = "youtube#channel", .id = id,
                         .contentDetails = New With {.relatedPlaylists = New With {.likes = channel("likes"), .uploads = channel("uploads")}}}))
+                ' As in the API, a lookup that matches no channel has no items member.
                 Return Tagged(New With {.kind = "youtube#channelListResponse",
-                    .pageInfo = New With {.totalResults = items.Count, .resultsPerPage = items.Count}, .items = items})
+                    .pageInfo = New With {.totalResults = items.Count, .resultsPerPage = items.Count}, .items = If(items.Count = 0, Nothing, items)})
             Case "/youtube/v3/playlistItems"
                 Dim playlistId = query("playlistId")
                 Dim owner = channels.FirstOrDefault(Function(c) c.Value(Of String)("uploads") = playlistId OrElse c.Value(Of String)("likes") = playlistId)

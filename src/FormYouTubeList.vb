@@ -25,8 +25,6 @@ Public Class FormYouTubeList
         ID = TextBoxID.Text
         URL = GET_LIST_URL.Replace("${API_ROOT}", API_ROOT).Replace("${ID}", ID).Replace("${API_KEY}", API_KEY)
         Using wc As New WebClient
-            Dim settings = New JsonSerializerSettings()
-            settings.ContractResolver = New Serialization.CamelCasePropertyNamesContractResolver
             wc.Encoding = Encoding.UTF8
             Dim resJson As String = wc.DownloadString(URL)
             Dim channelList As ChannelList = JsonConvert.DeserializeObject(Of ChannelList)(resJson)
@@ -55,8 +53,6 @@ Public Class FormYouTubeList
     Private Sub TimerTake_Tick(sender As Object, e As EventArgs) Handles TimerTake.Tick
         URL = GET_VIDEO_URL.Replace("${API_ROOT}", API_ROOT).Replace("${ID}", ID).Replace("${API_KEY}", API_KEY).Replace("${PLAY_LIST_ID}", PLAY_LIST_ID).Replace("${PAGE_TOKEN}", PAGE_TOKEN)
         Using wc As New WebClient
-            Dim settings = New JsonSerializerSettings()
-            settings.ContractResolver = New Serialization.CamelCasePropertyNamesContractResolver
             wc.Encoding = Encoding.UTF8
             Dim resJson As String = wc.DownloadString(URL)
             Dim videoList As VideoList = JsonConvert.DeserializeObject(Of VideoList)(resJson)

@@ -80,8 +80,8 @@ Public Class FormYouTubeList
         For Each listitem As ListViewItem In ListViewItems.Items
             ' SubItems includes the item's own text as its first entry, so all fifteen values are
             ' joined.
-            Dim lvsia() As String = listitem.SubItems.OfType(Of ListViewItem.ListViewSubItem).Select(Function(x) x.Text).ToArray
-            stringBuilder.AppendLine(Join(lvsia, vbTab))
+            Dim subItemTexts() As String = listitem.SubItems.OfType(Of ListViewItem.ListViewSubItem).Select(Function(x) x.Text).ToArray
+            stringBuilder.AppendLine(Join(subItemTexts, vbTab))
         Next
         Clipboard.SetText(stringBuilder.ToString)
     End Sub

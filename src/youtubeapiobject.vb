@@ -14,10 +14,10 @@ Public Class ChannelListItem
     ''' Stays Nothing until assigned, so code reading relatedPlaylists through it needs a null check
     ''' first.
     ''' </summary>
-    Public Property contentDetails As YouTubeList.contentDetail
+    Public Property contentDetails As contentDetail
 End Class
 Public Class contentDetail
-    Public Property relatedPlaylists As YouTubeList.relatedPlaylist
+    Public Property relatedPlaylists As relatedPlaylist
 End Class
 Public Class relatedPlaylist
     Public Property likes As String
